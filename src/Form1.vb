@@ -340,7 +340,7 @@ Public Class Form1
                 Select Case Convert.ToByte(Config(salen), 16)
                     Case &H8F
                         txbDIM1.Text &= "Å"
-                    Case &H83
+                    Case &H86
                         txbDIM1.Text &= "å"
                     Case &H84
                         txbDIM1.Text &= "ä"
@@ -348,9 +348,8 @@ Public Class Form1
                         txbDIM1.Text &= "Ä"
                     Case &H99
                         txbDIM1.Text &= "ö"
-                    ' Bytes 86 and 91 add no character, so the displayed line comes out shorter
-                    ' than 16.
-                    Case &H86, &H91
+                    ' Byte 91 adds no character, so the displayed line comes out shorter than 16.
+                    Case &H91
                     Case Else
 
                         txbDIM1.Text &= Chr(Convert.ToByte(Config(salen), 16))
@@ -364,7 +363,7 @@ Public Class Form1
                 Select Case Convert.ToByte(Config(salen), 16)
                     Case &H8F
                         txbDIM2.Text &= "Å"
-                    Case &H83
+                    Case &H86
                         txbDIM2.Text &= "å"
                     Case &H84
                         txbDIM2.Text &= "ä"
@@ -372,7 +371,7 @@ Public Class Form1
                         txbDIM2.Text &= "Ä"
                     Case &H99
                         txbDIM2.Text &= "ö"
-                    Case &H86, &H91
+                    Case &H91
                     Case Else
 
                         txbDIM2.Text &= Chr(Convert.ToByte(Config(salen), 16))

@@ -95,11 +95,12 @@ Public Class Form1Tests
         image(11) = 4
         image(12) = 30
         image(14) = 45
-        ' "Åka" and "Äta ärtor" in the box's letters: Å = 8F, Ä = 8E, ä = 84.
-        Dim lines = Text.Encoding.ASCII.GetBytes("_ka             _ta _rtor       ")
+        ' "Åka" and "Äta ärtor på" in the box's letters: Å = 8F, Ä = 8E, ä = 84, å = 86.
+        Dim lines = Text.Encoding.ASCII.GetBytes("_ka             _ta _rtor p_    ")
         lines(0) = &H8F
         lines(16) = &H8E
         lines(20) = &H84
+        lines(27) = &H86
         lines.CopyTo(image, 15)
         Using port As New IO.Ports.SerialPort(PortName, 115200)
             port.Open()
@@ -119,7 +120,7 @@ Public Class Form1Tests
         Assert.AreEqual({12, 4, 30, 45}, {Window.tbDRL.Value, Window.tbComfortTime.Value, Window.tbWelcomeMsgTime.Value, Window.tbPersonligTime.Value})
         Assert.AreEqual({"12", "4", "30", "45"}, {Window.lblDRL.Text, Window.lblComfortTime.Text, Window.lblWelcomeMsgTime.Text, Window.lblPersonligMsg.Text})
         Assert.AreEqual("Åka".PadRight(16), Window.txbDIM1.Text)
-        Assert.AreEqual("Äta ärtor".PadRight(16), Window.txbDIM2.Text)
+        Assert.AreEqual("Äta ärtor på".PadRight(16), Window.txbDIM2.Text)
     End Sub
 
     <Test>
@@ -138,6 +139,7 @@ Public Class Form1Tests
         StringAssert.StartsWith("W 00:01:00:01:00:00:00:00:00:0A:", saved)
         ' R ä k s m ö r g å s, then the padding.
         StringAssert.Contains(":52:84:6B:73:6D:99:72:67:86:73:20:", saved)
+        Assert.AreEqual("Räksmörgås".PadRight(16), Window.txbDIM1.Text)
     End Sub
 
     <Test>
