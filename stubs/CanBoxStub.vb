@@ -12,10 +12,10 @@ Module CanBoxStub
     <DllImport("libc", SetLastError:=True)>
     Private Function posix_openpt(flags As Integer) As Integer
     End Function
-    <DllImport("libc")>
+    <DllImport("libc", SetLastError:=True)>
     Private Function grantpt(fd As Integer) As Integer
     End Function
-    <DllImport("libc")>
+    <DllImport("libc", SetLastError:=True)>
     Private Function unlockpt(fd As Integer) As Integer
     End Function
     <DllImport("libc")>
