@@ -145,10 +145,10 @@ Public Class Form1
                         UtConfig(15 + salen) = &H99
                     Case "ö"
                         UtConfig(15 + salen) = &H99
+                    ' A character above U+00FF has no byte of its own and is written as "?".
+                    Case Is > ChrW(&HFF)
+                        UtConfig(15 + salen) = &H3F
                     Case Else
-                        ' Convert.ToByte on a Char throws OverflowException for any character
-                        ' above U+00FF. Only Latin-1 text and the letters mapped above can be
-                        ' encoded.
                         UtConfig(15 + salen) = Convert.ToByte(txbDIM1.Text.Chars(0 + salen))
                 End Select
                 salen += 1
@@ -173,6 +173,8 @@ Public Class Form1
                         UtConfig(31 + salen) = &H99
                     Case "ö"
                         UtConfig(31 + salen) = &H99
+                    Case Is > ChrW(&HFF)
+                        UtConfig(31 + salen) = &H3F
                     Case Else
                         UtConfig(31 + salen) = Convert.ToByte(txbDIM2.Text.Chars(0 + salen))
                 End Select
@@ -280,9 +282,12 @@ Public Class Form1
                 chbAutoCC.Checked = False
             End If
 
-            ' The slider range is 0–15, so the box must send 00–0F here. A larger value makes the
-            ' Value assignment throw.
-            tbDRL.Value = Convert.ToByte(Config(9), 16)
+            ' The slider range is 0–15. A larger value, such as FF from erased memory, is clamped to 15.
+            If Convert.ToByte(Config(9), 16) > tbDRL.Maximum Then
+                tbDRL.Value = tbDRL.Maximum
+            Else
+                tbDRL.Value = Convert.ToByte(Config(9), 16)
+            End If
             lblDRL.Text = tbDRL.Value
 
             If Config(10) = "01" Then
@@ -452,9 +457,11 @@ Public Class Form1
                 End If
 
             Catch ex As Exception
-                ' Timeouts, ports that cannot be opened and other errors all end up here. The port
-                ' is closed and the next name is tried.
+                ' Timeouts, ports that cannot be opened and other errors all end up here, also when
+                ' the box answered "V" but not "G". The port is closed, the box counts as not found
+                ' and the next name is tried.
                 SerialPort1.Close()
+                bConnState = False
             End Try
 
         Next
@@ -507,7 +514,13 @@ Public Class Form1
             Next
 
             System.Threading.Thread.Sleep(700)
-            Uppdatera()
+            ' A box that does not answer in time leaves nothing to verify against.
+            Try
+                Uppdatera()
+            Catch ex As TimeoutException
+                MessageBox.Show("Kunde inte verifiera data!", "Fel vid spara till EEPROM")
+                Exit Sub
+            End Try
 
             Dim Ut12() As String = Split(Config1, ":")
 
@@ -515,9 +528,8 @@ Public Class Form1
 
             verifyfault = False
 
-            ' Fields 0 to 47 are compared as numbers, so "1" and "01" count as equal. Byte 48 is
-            ' not checked.
-            For tmp As Integer = 0 To 47
+            ' Fields 0 to 48 are compared as numbers, so "1" and "01" count as equal.
+            For tmp As Integer = 0 To 48
                 If (Convert.ToInt16(Ut12(tmp), 16) <> Convert.ToInt16(Ut21(tmp), 16)) Then
                     verifyfault = True
                 End If
@@ -542,7 +554,11 @@ Public Class Form1
                 SerialPort1.Write("Z")
 
                 System.Threading.Thread.Sleep(700)
-                Uppdatera()
+                Try
+                    Uppdatera()
+                Catch ex As TimeoutException
+                    MessageBox.Show("Kunde inte verifiera data!", "Fel vid spara till EEPROM")
+                End Try
 
             End If
         End If

@@ -2,6 +2,7 @@
 ' device: it does the box's side of the program's protocol on a pseudo-terminal, linked at a port
 ' path that the program finds, and holds the box's 50-byte image in memory.
 '   mono CanBoxStub.exe [port path, default /dev/ttyUSB0] [version text, default "CanBox v2.1"]
+'                       [replies it gives before it falls silent, default no limit]
 ' The program must run with stubs/bin/ptycable.so preloaded to open the pty (see ptycable.c).
 Imports System.Runtime.InteropServices
 
@@ -65,6 +66,7 @@ Module CanBoxStub
     Sub Main(args As String())
         Dim port = If(args.Length > 0, args(0), "/dev/ttyUSB0")
         Dim version = If(args.Length > 1, args(1), "CanBox v2.1")
+        Dim replies = If(args.Length > 2, CInt(args(2)), Integer.MaxValue)
 
         Dim master = posix_openpt(O_RDWR Or O_NOCTTY)
         If master < 0 OrElse grantpt(master) <> 0 OrElse unlockpt(master) <> 0 Then
@@ -92,6 +94,8 @@ Module CanBoxStub
                            Return one(0)
                        End Function
         Dim send = Sub(reply As String)
+                       If replies = 0 Then Return
+                       replies -= 1
                        Dim bytes = System.Text.Encoding.ASCII.GetBytes(reply & vbCrLf)
                        write(master, bytes, New IntPtr(bytes.Length))
                    End Sub

@@ -44,8 +44,9 @@ Public Class Form1Tests
         Next
     End Sub
 
-    Private Sub StartBox()
-        Box = New Process With {.StartInfo = New ProcessStartInfo("mono", "CanBoxStub.exe " & PortName) With {
+    ''' <summary>Starts the stand-in box, which falls silent after the given number of replies.</summary>
+    Private Sub StartBox(Optional replies As Integer = Integer.MaxValue)
+        Box = New Process With {.StartInfo = New ProcessStartInfo("mono", $"CanBoxStub.exe {PortName} ""CanBox v2.1"" {replies}") With {
             .WorkingDirectory = TestContext.CurrentContext.TestDirectory,
             .UseShellExecute = False,
             .RedirectStandardOutput = True}}
@@ -82,6 +83,16 @@ Public Class Form1Tests
 
         Assert.AreEqual({"Error"}, Captions)
         Assert.AreEqual(Drawing.Color.Red, Window.lblVersion.ForeColor)
+
+        ' A box that gives its version but not its settings is not taken either, and Spara does nothing.
+        Window.Dispose()
+        Captions.Clear()
+        StartBox(replies:=1)
+        ShowForm()
+        Window.btnWrite.PerformClick()
+
+        Assert.AreEqual({"Error"}, Captions)
+        Assert.AreEqual(Drawing.Color.Red, Window.lblVersion.ForeColor)
     End Sub
 
     <Test>
@@ -91,7 +102,8 @@ Public Class Form1Tests
         image(0) = 1
         image(3) = 2
         image(6) = 3
-        image(9) = 12
+        ' Erased memory reads FF: the DRL slider stops at its top, 15.
+        image(9) = &HFF
         image(11) = 4
         image(12) = 30
         image(14) = 45
@@ -117,20 +129,22 @@ Public Class Form1Tests
         Assert.IsFalse(Window.chbLockBlink.Checked)
         Assert.IsTrue(Window.rbtKomfort4.Checked)
         Assert.IsTrue(Window.rbtInstegSpegelPosDim.Checked)
-        Assert.AreEqual({12, 4, 30, 45}, {Window.tbDRL.Value, Window.tbComfortTime.Value, Window.tbWelcomeMsgTime.Value, Window.tbPersonligTime.Value})
-        Assert.AreEqual({"12", "4", "30", "45"}, {Window.lblDRL.Text, Window.lblComfortTime.Text, Window.lblWelcomeMsgTime.Text, Window.lblPersonligMsg.Text})
+        Assert.AreEqual({15, 4, 30, 45}, {Window.tbDRL.Value, Window.tbComfortTime.Value, Window.tbWelcomeMsgTime.Value, Window.tbPersonligTime.Value})
+        Assert.AreEqual({"15", "4", "30", "45"}, {Window.lblDRL.Text, Window.lblComfortTime.Text, Window.lblWelcomeMsgTime.Text, Window.lblPersonligMsg.Text})
         Assert.AreEqual("Åka".PadRight(16), Window.txbDIM1.Text)
         Assert.AreEqual("Äta ärtor på".PadRight(16), Window.txbDIM2.Text)
     End Sub
 
     <Test>
     Public Sub SavesTheChangedSettingsAndReadsThemBack()
-        StartBox()
+        ' The box answers V and G at the start and G after the first save, then falls silent.
+        StartBox(replies:=3)
         ShowForm()
         Window.chbLockBlink.Checked = True
         Window.rbtKomfort3.Checked = True
         Window.tbDRL.Value = 10
         Window.txbDIM1.Text = "Räksmörgås"
+        Window.txbDIM2.Text = "10 €"
 
         Window.btnWrite.PerformClick()
 
@@ -139,12 +153,20 @@ Public Class Form1Tests
         StringAssert.StartsWith("W 00:01:00:01:00:00:00:00:00:0A:", saved)
         ' R ä k s m ö r g å s, then the padding.
         StringAssert.Contains(":52:84:6B:73:6D:99:72:67:86:73:20:", saved)
+        ' The euro sign has no byte of its own and goes as "?".
+        StringAssert.Contains(":31:30:20:3F:20:", saved)
         Assert.AreEqual("Räksmörgås".PadRight(16), Window.txbDIM1.Text)
+        Assert.AreEqual("10 ?".PadRight(16), Window.txbDIM2.Text)
+
+        Window.btnWrite.PerformClick()
+
+        Assert.AreEqual({"Spara", "Fel vid spara till EEPROM"}, Captions)
     End Sub
 
     <Test>
     Public Sub ResetsTheBoxOnlyWhenAnsweredYes()
-        StartBox()
+        ' The box answers V and G at the start and G after the first reset, then falls silent.
+        StartBox(replies:=3)
         ShowForm()
         Window.tbDRL.Value = 3
         Window.txbDIM1.Text = "Hej"
@@ -163,5 +185,9 @@ Public Class Form1Tests
         StringAssert.StartsWith("Z ", BoxSaid(5)(3))
         Assert.AreEqual(8, Window.tbDRL.Value)
         Assert.AreEqual("", Window.txbDIM1.Text.Trim())
+
+        Window.btnResetDefaults.PerformClick()
+
+        Assert.AreEqual({"Återställ", "Återställ", "Återställ", "Fel vid spara till EEPROM"}, Captions)
     End Sub
 End Class
