@@ -27,8 +27,8 @@ Public Class Form1
         If bConnState = True Then
 
             Dim i As Byte
-            Dim salen As Integer
-            Dim se As Char
+            Dim pos As Integer
+            Dim ch As Char
             Dim utString As String = ""
 
             If chbAutoFoldMirrors.Checked Then
@@ -111,8 +111,8 @@ Public Class Form1
                 ' first byte of DIM2. The DIM2 fill below must therefore come after it. When the
                 ' text already holds 16 characters, no padding is written. Example: "Hej" gives
                 ' letters in 15–17 and spaces in 18–31.
-                For salen = txbDIM1.Text.Length To 16
-                    UtConfig(15 + salen) = CByte(&H20)
+                For pos = txbDIM1.Text.Length To 16
+                    UtConfig(15 + pos) = CByte(&H20)
                 Next
 
             End If
@@ -121,64 +121,64 @@ Public Class Form1
                 ' Like DIM1, this padding reaches one byte past the field, up to byte 47. The
                 ' mirror-lamp value set below overwrites that byte, so the order of these steps
                 ' matters.
-                For salen = txbDIM2.Text.Length To 16
-                    UtConfig(31 + salen) = CByte(&H20)
+                For pos = txbDIM2.Text.Length To 16
+                    UtConfig(31 + pos) = CByte(&H20)
                 Next
             End If
 
-            salen = 0
-            Do While (salen <= txbDIM1.Text.Length - 1)
+            pos = 0
+            Do While (pos <= txbDIM1.Text.Length - 1)
 
-                se = txbDIM1.Text.Chars(0 + salen)
-                Select Case se
+                ch = txbDIM1.Text.Chars(0 + pos)
+                Select Case ch
 
                     Case "Å"
-                        UtConfig(15 + salen) = &H8F
+                        UtConfig(15 + pos) = &H8F
                     Case "å"
-                        UtConfig(15 + salen) = &H86
+                        UtConfig(15 + pos) = &H86
                     Case "Ä"
-                        UtConfig(15 + salen) = &H8E
+                        UtConfig(15 + pos) = &H8E
                     Case "ä"
-                        UtConfig(15 + salen) = &H84
+                        UtConfig(15 + pos) = &H84
                     ' Ö and ö both encode to 99, which reads back as ö.
                     Case "Ö"
-                        UtConfig(15 + salen) = &H99
+                        UtConfig(15 + pos) = &H99
                     Case "ö"
-                        UtConfig(15 + salen) = &H99
+                        UtConfig(15 + pos) = &H99
                     ' A character above U+00FF has no byte of its own and is written as "?".
                     Case Is > ChrW(&HFF)
-                        UtConfig(15 + salen) = &H3F
+                        UtConfig(15 + pos) = &H3F
                     Case Else
-                        UtConfig(15 + salen) = Convert.ToByte(txbDIM1.Text.Chars(0 + salen))
+                        UtConfig(15 + pos) = Convert.ToByte(txbDIM1.Text.Chars(0 + pos))
                 End Select
-                salen += 1
+                pos += 1
             Loop
 
-            salen = 0
+            pos = 0
             'Message DIM2
-            Do While (salen <= txbDIM2.Text.Length - 1)
+            Do While (pos <= txbDIM2.Text.Length - 1)
 
-                se = txbDIM2.Text.Chars(0 + salen)
-                Select Case se
+                ch = txbDIM2.Text.Chars(0 + pos)
+                Select Case ch
 
                     Case "Å"
-                        UtConfig(31 + salen) = &H8F
+                        UtConfig(31 + pos) = &H8F
                     Case "å"
-                        UtConfig(31 + salen) = &H86
+                        UtConfig(31 + pos) = &H86
                     Case "Ä"
-                        UtConfig(31 + salen) = &H8E
+                        UtConfig(31 + pos) = &H8E
                     Case "ä"
-                        UtConfig(31 + salen) = &H84
+                        UtConfig(31 + pos) = &H84
                     Case "Ö"
-                        UtConfig(31 + salen) = &H99
+                        UtConfig(31 + pos) = &H99
                     Case "ö"
-                        UtConfig(31 + salen) = &H99
+                        UtConfig(31 + pos) = &H99
                     Case Is > ChrW(&HFF)
-                        UtConfig(31 + salen) = &H3F
+                        UtConfig(31 + pos) = &H3F
                     Case Else
-                        UtConfig(31 + salen) = Convert.ToByte(txbDIM2.Text.Chars(0 + salen))
+                        UtConfig(31 + pos) = Convert.ToByte(txbDIM2.Text.Chars(0 + pos))
                 End Select
-                salen += 1
+                pos += 1
             Loop
 
             If chkbAktiveraSpegellampor.Checked Then
@@ -337,12 +337,12 @@ Public Class Form1
                 tbPersonligTime.Value = Convert.ToByte(Config(14), 16)
             End If
 
-            Dim salen As Integer
+            Dim field As Integer
 
             txbDIM1.Text = ""
             'Message DIM1
-            For salen = 15 To 30
-                Select Case Convert.ToByte(Config(salen), 16)
+            For field = 15 To 30
+                Select Case Convert.ToByte(Config(field), 16)
                     Case &H8F
                         txbDIM1.Text &= "Å"
                     Case &H86
@@ -357,15 +357,15 @@ Public Class Form1
                     Case &H91
                     Case Else
 
-                        txbDIM1.Text &= Chr(Convert.ToByte(Config(salen), 16))
+                        txbDIM1.Text &= Chr(Convert.ToByte(Config(field), 16))
 
                 End Select
             Next
 
             txbDIM2.Text = ""
             'Message DIM2
-            For salen = 31 To 46
-                Select Case Convert.ToByte(Config(salen), 16)
+            For field = 31 To 46
+                Select Case Convert.ToByte(Config(field), 16)
                     Case &H8F
                         txbDIM2.Text &= "Å"
                     Case &H86
@@ -379,7 +379,7 @@ Public Class Form1
                     Case &H91
                     Case Else
 
-                        txbDIM2.Text &= Chr(Convert.ToByte(Config(salen), 16))
+                        txbDIM2.Text &= Chr(Convert.ToByte(Config(field), 16))
 
                 End Select
             Next
