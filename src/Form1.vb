@@ -502,14 +502,14 @@ Public Class Form1
 
             KalkyleraUtData()
             Dim verifyfault As Boolean
-            Dim lid As Integer
+            Dim i As Integer
 
             SerialPort1.Write("W")
 
             ' Only bytes 0 to 48 are sent, one every 50 ms, about 2.5 s in all. Byte 49 appears in
             ' Config2 but is never written.
-            For lid = 0 To 48
-                SerialPort1.Write(UtConfig, lid, 1)
+            For i = 0 To 48
+                SerialPort1.Write(UtConfig, i, 1)
                 System.Threading.Thread.Sleep(50)
             Next
 
@@ -522,15 +522,15 @@ Public Class Form1
                 Exit Sub
             End Try
 
-            Dim Ut12() As String = Split(Config1, ":")
+            Dim readBack() As String = Split(Config1, ":")
 
-            Dim Ut21() As String = Split(Config2, ":")
+            Dim written() As String = Split(Config2, ":")
 
             verifyfault = False
 
             ' Fields 0 to 48 are compared as numbers, so "1" and "01" count as equal.
             For tmp As Integer = 0 To 48
-                If (Convert.ToInt16(Ut12(tmp), 16) <> Convert.ToInt16(Ut21(tmp), 16)) Then
+                If (Convert.ToInt16(readBack(tmp), 16) <> Convert.ToInt16(written(tmp), 16)) Then
                     verifyfault = True
                 End If
             Next
