@@ -670,7 +670,7 @@ Public Class Form1
         lblDRL.Text = tbDRL.Value
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkbHighBeamFogLights.CheckedChanged
+    Private Sub chkbHighBeamFogLights_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkbHighBeamFogLights.CheckedChanged
         KalkyleraUtData()
     End Sub
 End Class
