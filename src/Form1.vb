@@ -112,7 +112,7 @@ Public Class Form1
                 ' text already holds 16 characters, no padding is written. Example: "Hej" gives
                 ' letters in 15–17 and spaces in 18–31.
                 For pos = txbDIM1.Text.Length To 16
-                    UtConfig(15 + pos) = CByte(&H20)
+                    UtConfig(15 + pos) = &H20
                 Next
 
             End If
@@ -122,14 +122,14 @@ Public Class Form1
                 ' mirror-lamp value set below overwrites that byte, so the order of these steps
                 ' matters.
                 For pos = txbDIM2.Text.Length To 16
-                    UtConfig(31 + pos) = CByte(&H20)
+                    UtConfig(31 + pos) = &H20
                 Next
             End If
 
             pos = 0
             Do While (pos <= txbDIM1.Text.Length - 1)
 
-                ch = txbDIM1.Text.Chars(0 + pos)
+                ch = txbDIM1.Text.Chars(pos)
                 Select Case ch
 
                     Case "Å"
@@ -149,7 +149,7 @@ Public Class Form1
                     Case Is > ChrW(&HFF)
                         UtConfig(15 + pos) = &H3F
                     Case Else
-                        UtConfig(15 + pos) = Convert.ToByte(txbDIM1.Text.Chars(0 + pos))
+                        UtConfig(15 + pos) = Convert.ToByte(ch)
                 End Select
                 pos += 1
             Loop
@@ -158,7 +158,7 @@ Public Class Form1
             'Message DIM2
             Do While (pos <= txbDIM2.Text.Length - 1)
 
-                ch = txbDIM2.Text.Chars(0 + pos)
+                ch = txbDIM2.Text.Chars(pos)
                 Select Case ch
 
                     Case "Å"
@@ -176,7 +176,7 @@ Public Class Form1
                     Case Is > ChrW(&HFF)
                         UtConfig(31 + pos) = &H3F
                     Case Else
-                        UtConfig(31 + pos) = Convert.ToByte(txbDIM2.Text.Chars(0 + pos))
+                        UtConfig(31 + pos) = Convert.ToByte(ch)
                 End Select
                 pos += 1
             Loop
