@@ -297,7 +297,7 @@ Public Class Form1
             End If
 
             ' The slider accepts 1–5. Stored values above 5 fall back to 1.
-            If (Convert.ToByte(Config(11), 16) > 5) Then
+            If (Convert.ToByte(Config(11), 16) > tbComfortTime.Maximum) Then
                 Config(11) = "1"
             End If
 
@@ -306,7 +306,7 @@ Public Class Form1
 
             ' Values above 60 fall back to 0F (15). Anything still outside the slider's 5–60 range
             ' is clamped below, while the label shows the unclamped number.
-            If (Convert.ToByte(Config(12), 16) > 60) Then
+            If (Convert.ToByte(Config(12), 16) > tbWelcomeMsgTime.Maximum) Then
                 Config(12) = "0F"
             End If
 
